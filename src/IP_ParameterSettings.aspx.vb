@@ -507,14 +507,14 @@ Partial Class IP_ParameterSettings
         ' SalutationForNewBornDrop, SelectReIpApproval, txtAdmissionHour and txtBackdays are
         ' passed on without that step.
         objdto.IPC_BILLSEP = BillSldrop.Value.Replace("'", "") 'dropdown
-        objdto.IPN_CASH = IIf(CashTxt.Value = "", 0, CashTxt.Value).Replace("'", "") ''textbox
-        objdto.IPN_CREDIT = IIf(CreditTxt.Value = "", 0, CreditTxt.Value).Replace("'", "") ''textbox
-        objdto.IPN_COMPLI = IIf(ComplmntyTxt.Value = "", 0, ComplmntyTxt.Value).Replace("'", "") ''textbox
-        objdto.IPN_RECP = IIf(RecieptNoTxt.Value = "", 0, RecieptNoTxt.Value).Replace("'", "") ''textbox
-        objdto.IPN_ARNO = IIf(AdvanceTxt.Value = "", 0, AdvanceTxt.Value).Replace("'", "") ''textbox
-        objdto.IPN_PETTYNO = IIf(PettycashTxt.Value = "", 0, PettycashTxt.Value).Replace("'", "") ''textbox
+        objdto.IPN_CASH = IIf(CashTxt.Value = "", "0", CashTxt.Value).Replace("'", "") ''textbox
+        objdto.IPN_CREDIT = IIf(CreditTxt.Value = "", "0", CreditTxt.Value).Replace("'", "") ''textbox
+        objdto.IPN_COMPLI = IIf(ComplmntyTxt.Value = "", "0", ComplmntyTxt.Value).Replace("'", "") ''textbox
+        objdto.IPN_RECP = IIf(RecieptNoTxt.Value = "", "0", RecieptNoTxt.Value).Replace("'", "") ''textbox
+        objdto.IPN_ARNO = IIf(AdvanceTxt.Value = "", "0", AdvanceTxt.Value).Replace("'", "") ''textbox
+        objdto.IPN_PETTYNO = IIf(PettycashTxt.Value = "", "0", PettycashTxt.Value).Replace("'", "") ''textbox
         objdto.IPC_IPRECORD = KeepIPDrop.Value.Replace("'", "") ''dropdown
-        objdto.IPN_IDLETIME = IIf(IdleTimeTxt.Value = "", 0, IdleTimeTxt.Value).Replace("'", "") ''textbox
+        objdto.IPN_IDLETIME = IIf(IdleTimeTxt.Value = "", "0", IdleTimeTxt.Value).Replace("'", "") ''textbox
 
         objdto.IPC_VSCODE = DoctorVisitDrop.Value.Replace("'", "") ''dropdown
         objdto.IPC_DOC_VS_CODE = AutoVisitTypeDrop.Value.Replace("'", "") ''dropdown
@@ -535,19 +535,19 @@ Partial Class IP_ParameterSettings
         objdto.IPC_AlertLimt = IIf(txtAlertLimt.Value = "", 0, Val(txtAlertLimt.Value))
         objdto.IPC_BlockLimt = IIf(txtBlockLimit.Value = "", 0, Val(txtBlockLimit.Value))
 
-        objdto.IPN_DAYS = IIf(GraceDaysTxt.Value = "", 0, GraceDaysTxt.Value).Replace("'", "") ''textbox
+        objdto.IPN_DAYS = IIf(GraceDaysTxt.Value = "", "0", GraceDaysTxt.Value).Replace("'", "") ''textbox
 
         objdto.SHARESC_CODE = ShareHoldersDrop.Value.Replace("'", "") ''dropdown
         objdto.IPC_STAFFSCHEME = StaffDrop.Value.Replace("'", "") ''dropdown
         objdto.IPC_NEWBORN_SACODE = SalutationForNewBornDrop.Value ''dropdown
-        objdto.IPN_MINHRFORHALFDAYRENT = IIf(MinHalfHourTxt.Value = "", 0, MinHalfHourTxt.Value).Replace("'", "") ''textbox
-        objdto.IPN_MINHRFORFULLDAYRENT = IIf(MinFullHourTxt.Value = "", 0, MinFullHourTxt.Value).Replace("'", "") ''textbox
+        objdto.IPN_MINHRFORHALFDAYRENT = IIf(MinHalfHourTxt.Value = "", "0", MinHalfHourTxt.Value).Replace("'", "") ''textbox
+        objdto.IPN_MINHRFORFULLDAYRENT = IIf(MinFullHourTxt.Value = "", "0", MinFullHourTxt.Value).Replace("'", "") ''textbox
         ' Val gives 0 for an empty box and stops at the first non-numeric character.
         objdto.IPD_LASTIPNUMBER = Val(LastIndivtlIPNOTxt.Value) ''textbox
-        objdto.IPC_ROUND = IIf(PaiseTxt.Value = "", 0, PaiseTxt.Value).Replace("'", "") ''textbox
+        objdto.IPC_ROUND = IIf(PaiseTxt.Value = "", "0", PaiseTxt.Value).Replace("'", "") ''textbox
 
-        objdto.IPN_NETDECROUND = IIf(PatientPayableRoundDrop.Value = "", 0, PatientPayableRoundDrop.Value).Replace("'", "") ''dropdown
-        objdto.IPN_CRDECROUND = IIf(CreditRoundDrop.Value = "", 0, CreditRoundDrop.Value).Replace("'", "") ''dropdown
+        objdto.IPN_NETDECROUND = IIf(PatientPayableRoundDrop.Value = "", "0", PatientPayableRoundDrop.Value).Replace("'", "") ''dropdown
+        objdto.IPN_CRDECROUND = IIf(CreditRoundDrop.Value = "", "0", CreditRoundDrop.Value).Replace("'", "") ''dropdown
         objdto.IPC_RNDTYPE = RoundingDrop.Value.Replace("'", "") ''dropdown
         objdto.doc_visitduradmission = VisitDurAdmission.Value.Replace("'", "") ''dropdown
 
@@ -772,18 +772,18 @@ Partial Class IP_ParameterSettings
         objdto.hoc_serviceregno = ServiceTaxTxt1.Value.Replace("'", "")
 
 
-        objdto.HOD_SERVICETAXPER = IIf(ServiceTaxTxt2.Value = "", 0, ServiceTaxTxt2.Value).Replace("'", "")
-        objdto.HOD_EDCESSAXPER = IIf(ServiceTaxTxt3.Value = "", 0, ServiceTaxTxt3.Value).Replace("'", "")
-        objdto.HOD_SHEDCESSAXPER = IIf(ServiceTaxTxt4.Value = "", 0, ServiceTaxTxt4.Value).Replace("'", "")
+        objdto.HOD_SERVICETAXPER = IIf(ServiceTaxTxt2.Value = "", "0", ServiceTaxTxt2.Value).Replace("'", "")
+        objdto.HOD_EDCESSAXPER = IIf(ServiceTaxTxt3.Value = "", "0", ServiceTaxTxt3.Value).Replace("'", "")
+        objdto.HOD_SHEDCESSAXPER = IIf(ServiceTaxTxt4.Value = "", "0", ServiceTaxTxt4.Value).Replace("'", "")
 
         'changes w.r.t 25-02-2014
 
-        objdto.hoc_creditcardexpdt = IIf(CreditCardExpDateDrop.Value = "", 0, CreditCardExpDateDrop.Value).Replace("'", "")
+        objdto.hoc_creditcardexpdt = IIf(CreditCardExpDateDrop.Value = "", "0", CreditCardExpDateDrop.Value).Replace("'", "")
 
         ' w.r.t 02/06/2014-------------------------
-        objdto.hon_servicetaxdecrnd = IIf(ServiceTaxDrop1.Value = "", 0, ServiceTaxDrop1.Value).Replace("'", "")
-        objdto.hon_edcesstaxdecrnd = IIf(ServiceTaxDrop2.Value = "", 0, ServiceTaxDrop2.Value).Replace("'", "")
-        objdto.hon_shedcesstaxdecrnd = IIf(ServiceTaxDrop3.Value = "", 0, ServiceTaxDrop3.Value).Replace("'", "")
+        objdto.hon_servicetaxdecrnd = IIf(ServiceTaxDrop1.Value = "", "0", ServiceTaxDrop1.Value).Replace("'", "")
+        objdto.hon_edcesstaxdecrnd = IIf(ServiceTaxDrop2.Value = "", "0", ServiceTaxDrop2.Value).Replace("'", "")
+        objdto.hon_shedcesstaxdecrnd = IIf(ServiceTaxDrop3.Value = "", "0", ServiceTaxDrop3.Value).Replace("'", "")
 
         'changes for re ip Approval w.r.t 13-05-2015
         objdto.IPC_REIPAPPROVAL = SelectReIpApproval.Value
