@@ -33,8 +33,7 @@ Partial Class IP_ParameterSettings
     ''' <summary>
     ''' Fills every control from the stored parameters for the hospital in Session("HoCode"). Any
     ''' error stops the fill at that point and is only logged, so later controls keep their previous
-    ''' state. Such errors include a missing session value, an absent column, an empty table, or a
-    ''' null tax percentage.
+    ''' state. Such errors include a missing session value, an absent column or an empty table.
     ''' </summary>
     Public Sub FetchData()
         Try
@@ -464,11 +463,10 @@ Partial Class IP_ParameterSettings
             End If
 
             ServiceTaxTxt1.Value = dtHospital.Rows(0)("hoc_serviceregno").ToString()
-            ' Convert.ToDecimal throws on a null percentage, which ends the fill here. The service
-            ' tax rounding lists and the re-IP fields then stay unset.
-            ServiceTaxTxt2.Value = Convert.ToDecimal(dtHospital.Rows(0)("HOD_SERVICETAXPER")).ToString()
-            ServiceTaxTxt3.Value = Convert.ToDecimal(dtHospital.Rows(0)("HOD_EDCESSAXPER")).ToString()
-            ServiceTaxTxt4.Value = Convert.ToDecimal(dtHospital.Rows(0)("HOD_SHEDCESSAXPER")).ToString()
+            ' A null percentage leaves its box empty.
+            ServiceTaxTxt2.Value = If(IsDBNull(dtHospital.Rows(0)("HOD_SERVICETAXPER")), "", Convert.ToDecimal(dtHospital.Rows(0)("HOD_SERVICETAXPER")).ToString())
+            ServiceTaxTxt3.Value = If(IsDBNull(dtHospital.Rows(0)("HOD_EDCESSAXPER")), "", Convert.ToDecimal(dtHospital.Rows(0)("HOD_EDCESSAXPER")).ToString())
+            ServiceTaxTxt4.Value = If(IsDBNull(dtHospital.Rows(0)("HOD_SHEDCESSAXPER")), "", Convert.ToDecimal(dtHospital.Rows(0)("HOD_SHEDCESSAXPER")).ToString())
             'Decrement will be selected from the dtail is fetched by decrement value
             ServiceTaxDrop1.Value = dtHospital.Rows(0)("hon_servicetaxdecrnd").ToString()
             ServiceTaxDrop2.Value = dtHospital.Rows(0)("hon_edcesstaxdecrnd").ToString()
@@ -692,6 +690,11 @@ Partial Class IP_ParameterSettings
             objdto.IPSCHEME_PROCEDURENAME = "Y"
         Else
             objdto.IPSCHEME_PROCEDURENAME = "N"
+        End If
+        If GatePassChk.Checked = True Then
+            objdto.GATEPASS = "Y"
+        Else
+            objdto.GATEPASS = "N"
         End If
 
         If ChangeVisitChk.Checked = True Then

@@ -31,7 +31,7 @@ Public Class ParameterSettingsTests
 
         Dim html As String = page.Save(False, ("CashTxt", "1600"), ("CreditChk", "on"), ("AdvDescTxt", "Deposit"),
                                        ("IndivitualIPReqChk", "on"), ("LastIndivtlIPNOTxt", "42"), ("idproofreqdrop", "Y"),
-                                       ("ServiceTaxTxt1", "STX-2"), ("ServiceTaxTxt2", "14.5"), ("VisitDurAdmission", "2"))
+                                       ("ServiceTaxTxt1", "STX-2"), ("ServiceTaxTxt2", "14.5"), ("VisitDurAdmission", "2"), ("GatePassChk", "on"))
 
         Assert.Contains("ShowError('Info', 'Data saved successfully');", html)
         Assert.Equal("1600", Parameter("ipn_cash"))
@@ -40,11 +40,13 @@ Public Class ParameterSettingsTests
         Assert.Equal("42", Parameter("ipd_lastipnumber"))
         Assert.Equal("Y", Parameter("ipc_idproofreq"))
         Assert.Equal("2", Parameter("ipc_checkvisit_admission"))
+        Assert.Equal("Y", Parameter("gatepass"))
         Assert.Equal("STX-2", Hospital("hoc_serviceregno"))
         Assert.Equal("14.5", Hospital("hod_servicetaxper"))
         Assert.Equal("1600", InputValue(html, "CashTxt"))
         Assert.True(IsChecked(html, "CreditChk"))
         Assert.Equal("2", Options(html, "VisitDurAdmission")(0))
+        Assert.True(IsChecked(html, "GatePassChk"))
     End Sub
 
     <Fact>

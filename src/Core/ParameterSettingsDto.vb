@@ -77,6 +77,7 @@ Namespace Cylaza.Mediware.CAS.Core
         Public Property SRV_DATEEDIT As String
         Public Property IPC_CODENTRY As String
         Public Property IPSCHEME_PROCEDURENAME As String
+        Public Property GATEPASS As String
         Public Property IPC_MODIFYRATE_VISIT As String
         Public Property IPC_IPMEDRET_AFT_DISCHARGE As String
         Public Property IP_PASSREQ As String

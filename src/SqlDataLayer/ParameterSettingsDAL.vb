@@ -40,7 +40,7 @@ Namespace Cylaza.Mediware.CAS.SqlDataLayer
             ipc_bill = @IPC_BILL, ipc_housekeeping = @IPC_HOUSEKEEPING,
             ipc_svrtaxformedicine = @IPC_SVRTAXFORMEDICINE, ipc_ipno = @IPC_IPNO, ipc_modidate = @IPC_MODIDATE,
             ipc_bed = @IPC_BED, srv_dateedit = @SRV_DATEEDIT, ipc_codentry = @IPC_CODENTRY,
-            ipscheme_procedurename = @IPSCHEME_PROCEDURENAME, ipc_modifyrate_visit = @IPC_MODIFYRATE_VISIT,
+            ipscheme_procedurename = @IPSCHEME_PROCEDURENAME, gatepass = @GATEPASS, ipc_modifyrate_visit = @IPC_MODIFYRATE_VISIT,
             ipc_ipmedret_aft_discharge = @IPC_IPMEDRET_AFT_DISCHARGE, ip_passreq = @IP_PASSREQ,
             ipc_docbill = @IPC_DOCBILL, ipc_partreceipt = @IPC_PARTRECEIPT,
             ipc_modifyrate_service = @IPC_MODIFYRATE_SERVICE,
