@@ -25,9 +25,9 @@ Partial Class IP_ParameterSettings
                 Call FetchData()
             End If
         Catch ex As Exception
-            Dim serverityObj As New Cylaza.Mediware.CAS.SqlDataLayer.AppSettings
+            Dim appSettingsObj As New Cylaza.Mediware.CAS.SqlDataLayer.AppSettings
             ' The exception is logged and not rethrown, so the page still renders.
-            serverityObj.SaveTextToFile("ParameterSettings.aspx.vb; Method Name : " & GetCurrentMethod.Name & ", Exception Name: " & ex.Message & " Exception Source : " & ex.Source, Nothing, "", "")
+            appSettingsObj.SaveTextToFile("ParameterSettings.aspx.vb; Method Name : " & GetCurrentMethod.Name & ", Exception Name: " & ex.Message & " Exception Source : " & ex.Source, Nothing, "", "")
         End Try
     End Sub
     ''' <summary>
@@ -475,8 +475,8 @@ Partial Class IP_ParameterSettings
             SelectReIpApproval.Value = dtDetail.Rows(0)("IPC_REIPAPPROVAL").ToString()
             txtAdmissionHour.Value = dtDetail.Rows(0)("IPN_REIPHOURS").ToString()
         Catch ex As Exception
-            Dim serverityObj As New Cylaza.Mediware.CAS.SqlDataLayer.AppSettings
-            serverityObj.SaveTextToFile("ParameterSettings.aspx.vb; Method Name : " & GetCurrentMethod.Name & ", Exception Name: " & ex.Message & " Exception Source : " & ex.Source, Nothing, "", "")
+            Dim appSettingsObj As New Cylaza.Mediware.CAS.SqlDataLayer.AppSettings
+            appSettingsObj.SaveTextToFile("ParameterSettings.aspx.vb; Method Name : " & GetCurrentMethod.Name & ", Exception Name: " & ex.Message & " Exception Source : " & ex.Source, Nothing, "", "")
         End Try
     End Sub
     ''' <summary>

@@ -45,8 +45,8 @@ Namespace Cylaza.Mediware.CAS.Domain
             Try
                 Return _dal.SaveData(dto)
             Catch ex As Exception
-                Dim serverityObj As New AppSettings
-                serverityObj.SaveTextToFile("ParameterSettingsBLL.vb; Method Name : SaveData, Exception Name: " & ex.Message & " Exception Source : " & ex.Source, Nothing, "", "")
+                Dim appSettingsObj As New AppSettings
+                appSettingsObj.SaveTextToFile("ParameterSettingsBLL.vb; Method Name : SaveData, Exception Name: " & ex.Message & " Exception Source : " & ex.Source, Nothing, "", "")
                 Return False
             End Try
         End Function
