@@ -139,9 +139,8 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control2() As HtmlHead
             Dim ctrl As New HtmlHead("head")
-            Dim title As HtmlTitle = Me.__BuildControl__control3()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(title)
+            parser.AddParsedSubObject(Me.__BuildControl__control3())
             parser.AddParsedSubObject(Me.__BuildControl__control4())
             parser.AddParsedSubObject(Me.__BuildControl__control5())
             parser.AddParsedSubObject(Me.__BuildControl__control6())
@@ -229,9 +228,8 @@ Namespace ASP
             ' resolve against this page.
             ctrl.TemplateControl = Me
             ctrl.ID = "BillSldrop"
-            Dim firstItem As ListItem = Me.__BuildControl__control11()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control11())
             parser.AddParsedSubObject(Me.__BuildControl__control12())
             parser.AddParsedSubObject(Me.__BuildControl__control13())
             Return ctrl
@@ -333,9 +331,8 @@ Namespace ASP
             Me.KeepIPDrop = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "KeepIPDrop"
-            Dim firstItem As ListItem = Me.__BuildControl__control14()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control14())
             parser.AddParsedSubObject(Me.__BuildControl__control15())
             Return ctrl
         End Function
@@ -411,9 +408,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "DoctorVisitDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control16()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control16())
             Return ctrl
         End Function
 
@@ -431,9 +427,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "AutoVisitTypeDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control17()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control17())
             Return ctrl
         End Function
 
@@ -461,9 +456,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "NursingCareDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control18()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control18())
             Return ctrl
         End Function
 
@@ -481,9 +475,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "SurgMedicineDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control19()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control19())
             Return ctrl
         End Function
 
@@ -501,9 +494,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreChargesDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control20()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control20())
             Return ctrl
         End Function
 
@@ -521,9 +513,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "OperchargesDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control21()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control21())
             Return ctrl
         End Function
 
@@ -554,9 +545,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "AnaesSrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control22()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control22())
             Return ctrl
         End Function
 
@@ -574,9 +564,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "MedicineDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control23()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control23())
             Return ctrl
         End Function
 
@@ -597,9 +586,8 @@ Namespace ASP
             Me.TheatreDetails1 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreDetails1"
-            Dim firstItem As ListItem = Me.__BuildControl__control24()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control24())
             Return ctrl
         End Function
 
@@ -629,9 +617,8 @@ Namespace ASP
             Me.Select3 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "Select3"
-            Dim firstItem As ListItem = Me.__BuildControl__control25()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control25())
             parser.AddParsedSubObject(Me.__BuildControl__control26())
             Return ctrl
         End Function
@@ -649,9 +636,8 @@ Namespace ASP
             Me.TheatreDetails2 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreDetails2"
-            Dim firstItem As ListItem = Me.__BuildControl__control27()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control27())
             Return ctrl
         End Function
 
@@ -681,9 +667,8 @@ Namespace ASP
             Me.Select2 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "Select2"
-            Dim firstItem As ListItem = Me.__BuildControl__control28()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control28())
             parser.AddParsedSubObject(Me.__BuildControl__control29())
             Return ctrl
         End Function
@@ -701,9 +686,8 @@ Namespace ASP
             Me.TheatreDetails3 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreDetails3"
-            Dim firstItem As ListItem = Me.__BuildControl__control30()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control30())
             Return ctrl
         End Function
 
@@ -729,9 +713,8 @@ Namespace ASP
             Me.Select1 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "Select1"
-            Dim firstItem As ListItem = Me.__BuildControl__control31()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control31())
             parser.AddParsedSubObject(Me.__BuildControl__control32())
             Return ctrl
         End Function
@@ -749,9 +732,8 @@ Namespace ASP
             Me.TheatreDetails4 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreDetails4"
-            Dim firstItem As ListItem = Me.__BuildControl__control33()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control33())
             Return ctrl
         End Function
 
@@ -768,9 +750,8 @@ Namespace ASP
             Me.TheatreDetails5 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreDetails5"
-            Dim firstItem As ListItem = Me.__BuildControl__control34()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control34())
             Return ctrl
         End Function
 
@@ -800,9 +781,8 @@ Namespace ASP
             Me.TheatreDetails6 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreDetails6"
-            Dim firstItem As ListItem = Me.__BuildControl__control35()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control35())
             parser.AddParsedSubObject(Me.__BuildControl__control36())
             Return ctrl
         End Function
@@ -820,9 +800,8 @@ Namespace ASP
             Me.TheatreDetails7 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreDetails7"
-            Dim firstItem As ListItem = Me.__BuildControl__control37()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control37())
             Return ctrl
         End Function
 
@@ -839,9 +818,8 @@ Namespace ASP
             Me.TheatreDetails8 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreDetails8"
-            Dim firstItem As ListItem = Me.__BuildControl__control38()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control38())
             Return ctrl
         End Function
 
@@ -858,9 +836,8 @@ Namespace ASP
             Me.TheatreDetails9 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreDetails9"
-            Dim firstItem As ListItem = Me.__BuildControl__control39()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control39())
             Return ctrl
         End Function
 
@@ -877,9 +854,8 @@ Namespace ASP
             Me.TheatreDetails11 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TheatreDetails11"
-            Dim firstItem As ListItem = Me.__BuildControl__control40()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control40())
             Return ctrl
         End Function
 
@@ -897,9 +873,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "OutletDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control41()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control41())
             Return ctrl
         End Function
 
@@ -928,9 +903,8 @@ Namespace ASP
             Me.SurgeryTypeDrop = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "SurgeryTypeDrop"
-            Dim firstItem As ListItem = Me.__BuildControl__control42()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control42())
             parser.AddParsedSubObject(Me.__BuildControl__control43())
             Return ctrl
         End Function
@@ -957,9 +931,8 @@ Namespace ASP
             Me.SurgReqDrop = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "SurgReqDrop"
-            Dim firstItem As ListItem = Me.__BuildControl__control44()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control44())
             parser.AddParsedSubObject(Me.__BuildControl__control45())
             Return ctrl
         End Function
@@ -1001,9 +974,8 @@ Namespace ASP
             Me.GenderroomAlctnDrop = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "GenderroomAlctnDrop"
-            Dim firstItem As ListItem = Me.__BuildControl__control46()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control46())
             parser.AddParsedSubObject(Me.__BuildControl__control47())
             Return ctrl
         End Function
@@ -1088,9 +1060,8 @@ Namespace ASP
             Me.Head1Drop = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "Head1Drop"
-            Dim firstItem As ListItem = Me.__BuildControl__control48()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control48())
             Return ctrl
         End Function
 
@@ -1130,9 +1101,8 @@ Namespace ASP
             ' Head2Drop is sized by percentage (92% of its cell), not by a fixed pixel width like
             ' the other charge lists.
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 92%;")
-            Dim firstItem As ListItem = Me.__BuildControl__control49()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control49())
             Return ctrl
         End Function
 
@@ -1169,9 +1139,8 @@ Namespace ASP
             Me.Head3Drop = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "Head3Drop"
-            Dim firstItem As ListItem = Me.__BuildControl__control50()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control50())
             Return ctrl
         End Function
 
@@ -1242,9 +1211,8 @@ Namespace ASP
             Me.TelephonePopDrop = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "TelephonePopDrop"
-            Dim firstItem As ListItem = Me.__BuildControl__control51()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control51())
             Return ctrl
         End Function
 
@@ -1339,9 +1307,8 @@ Namespace ASP
             Me.ServiceTaxDrop1 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "ServiceTaxDrop1"
-            Dim firstItem As ListItem = Me.__BuildControl__control52()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control52())
             parser.AddParsedSubObject(Me.__BuildControl__control53())
             parser.AddParsedSubObject(Me.__BuildControl__control54())
             parser.AddParsedSubObject(Me.__BuildControl__control55())
@@ -1397,9 +1364,8 @@ Namespace ASP
             Me.ServiceTaxDrop2 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "ServiceTaxDrop2"
-            Dim firstItem As ListItem = Me.__BuildControl__control56()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control56())
             parser.AddParsedSubObject(Me.__BuildControl__control57())
             parser.AddParsedSubObject(Me.__BuildControl__control58())
             parser.AddParsedSubObject(Me.__BuildControl__control59())
@@ -1455,9 +1421,8 @@ Namespace ASP
             Me.ServiceTaxDrop3 = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "ServiceTaxDrop3"
-            Dim firstItem As ListItem = Me.__BuildControl__control60()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control60())
             parser.AddParsedSubObject(Me.__BuildControl__control61())
             parser.AddParsedSubObject(Me.__BuildControl__control62())
             parser.AddParsedSubObject(Me.__BuildControl__control63())
@@ -1628,9 +1593,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "CreditRoundDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 80px")
-            Dim firstItem As ListItem = Me.__BuildControl__control64()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control64())
             parser.AddParsedSubObject(Me.__BuildControl__control65())
             parser.AddParsedSubObject(Me.__BuildControl__control66())
             parser.AddParsedSubObject(Me.__BuildControl__control67())
@@ -1686,9 +1650,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "PatientPayableRoundDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 80px")
-            Dim firstItem As ListItem = Me.__BuildControl__control68()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control68())
             parser.AddParsedSubObject(Me.__BuildControl__control69())
             parser.AddParsedSubObject(Me.__BuildControl__control70())
             parser.AddParsedSubObject(Me.__BuildControl__control71())
@@ -1755,9 +1718,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "RoundingDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 80px")
-            Dim firstItem As ListItem = Me.__BuildControl__control72()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control72())
             parser.AddParsedSubObject(Me.__BuildControl__control73())
             parser.AddParsedSubObject(Me.__BuildControl__control74())
             Return ctrl
@@ -1819,9 +1781,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "VisitDurAdmission"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 80px")
-            Dim firstItem As ListItem = Me.__BuildControl__control75()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control75())
             parser.AddParsedSubObject(Me.__BuildControl__control76())
             parser.AddParsedSubObject(Me.__BuildControl__control77())
             Return ctrl
@@ -1902,9 +1863,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "SelectReIpApproval"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 65px")
-            Dim firstItem As ListItem = Me.__BuildControl__control78()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control78())
             parser.AddParsedSubObject(Me.__BuildControl__control79())
             parser.AddParsedSubObject(Me.__BuildControl__control80())
             Return ctrl
@@ -1961,9 +1921,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "ShareHoldersDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control81()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control81())
             Return ctrl
         End Function
 
@@ -1981,9 +1940,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "StaffDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control82()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control82())
             Return ctrl
         End Function
 
@@ -2002,9 +1960,8 @@ Namespace ASP
             Me.SalutationForNewBornDrop = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "SalutationForNewBornDrop"
-            Dim firstItem As ListItem = Me.__BuildControl__control83()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control83())
             Return ctrl
         End Function
 
@@ -2030,9 +1987,8 @@ Namespace ASP
             Me.idproofreqdrop = ctrl
             ctrl.TemplateControl = Me
             ctrl.ID = "idproofreqdrop"
-            Dim firstItem As ListItem = Me.__BuildControl__control84()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control84())
             parser.AddParsedSubObject(Me.__BuildControl__control85())
             Return ctrl
         End Function
@@ -2072,9 +2028,8 @@ Namespace ASP
             ctrl.TemplateControl = Me
             ctrl.ID = "CreditCardExpDateDrop"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 300px")
-            Dim firstItem As ListItem = Me.__BuildControl__control86()
             Dim parser As IParserAccessor = ctrl
-            parser.AddParsedSubObject(firstItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control86())
             parser.AddParsedSubObject(Me.__BuildControl__control87())
             parser.AddParsedSubObject(Me.__BuildControl__control88())
             Return ctrl
